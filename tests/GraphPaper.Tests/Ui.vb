@@ -56,6 +56,23 @@ Friend Module Ui
         Return Sub(window) window.DialogResult = button
     End Function
 
+    ''' <summary>
+    ''' Answers a graph window: its picture, drawn by its Paint handler, goes to inspect with the
+    ''' window, which is then closed.
+    ''' </summary>
+    Public Function OnWindow(Of T As Form)(ByVal inspect As Action(Of T, Bitmap)) As Action(Of Form)
+        Return Sub(window)
+                   Using picture As New Bitmap(window.ClientSize.Width, window.ClientSize.Height)
+                       window.DrawToBitmap(picture, New Rectangle(Point.Empty, picture.Size))
+                       inspect(DirectCast(window, T), picture)
+                   End Using
+                   window.Close()
+               End Sub
+    End Function
+
+    ''' <summary>Closes a window as its Close box would, without asking.</summary>
+    Public ReadOnly CloseIt As Action(Of Form) = Sub(window) window.Close()
+
     ''' <summary>The text of a message box; Mono keeps it in a non-public property.</summary>
     Private Function MessageOf(ByVal window As Form) As String
         Dim text As PropertyInfo = window.GetType().GetProperty("UIAMessage", BindingFlags.Instance Or BindingFlags.NonPublic)
