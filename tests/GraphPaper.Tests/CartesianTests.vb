@@ -1,13 +1,5 @@
 Public Class CartesianTests
 
-    ''' <summary>Runs a test on the Cartesian dialog that Form1 holds, loaded as a user sees it.</summary>
-    Private Shared Sub WithDialog(ByVal test As Action(Of Cartesian_Define))
-        Using main As New Form1
-            main.frmCartesian_Define.Show()
-            test(main.frmCartesian_Define)
-        End Using
-    End Sub
-
     Private Shared Function Items(ByVal list As ComboBox) As String()
         Return list.Items.Cast(Of String)().Select(Function(item) item.Trim()).ToArray()
     End Function
@@ -38,7 +30,7 @@ Public Class CartesianTests
 
     <Fact>
     Public Sub CreateDrawsTheGraphAtTheChosenSizeFontsAndWidths()
-        WithDialog(
+        Ui.WithDialog(Function(main) main.frmCartesian_Define,
             Sub(define)
                 define.txtGraphTitle.Text = "Paper"
                 define.txtX_AxisLabel.Text = "time"
@@ -74,7 +66,7 @@ Public Class CartesianTests
         For Each range In {(Low:="-10", High:="10", Column:=220, Row:=210),
                            (Low:="0", High:="10", Column:=60, Row:=369),
                            (Low:="-10", High:="0", Column:=379, Row:=50)}
-            WithDialog(
+            Ui.WithDialog(Function(main) main.frmCartesian_Define,
                 Sub(define)
                     define.txtMinX.Text = range.Low
                     define.txtMaxX.Text = range.High
@@ -94,7 +86,7 @@ Public Class CartesianTests
     Public Sub NumbersNoLeavesTheNumbersOff()
         Dim redBelowAxis As New List(Of Integer)
         For Each choice In {True, False}
-            WithDialog(
+            Ui.WithDialog(Function(main) main.frmCartesian_Define,
                 Sub(define)
                     If Not choice Then define.radNumbersNo.PerformClick()
                     Ui.Answering(Sub() define.btnCreateGraph.PerformClick(),
@@ -111,34 +103,25 @@ Public Class CartesianTests
         Assert.Equal(0, redBelowAxis(1))
     End Sub
 
-    ''' <summary>
-    ''' Sets up the dialog, clicks Create Graph and answers each window with OK, a graph window by
-    ''' closing it. Returns the windows seen.
-    ''' </summary>
-    Private Shared Function Create(ByVal define As Cartesian_Define, ByVal setUp As Action) As List(Of Ui.Seen)
-        setUp()
-        Return Ui.Answering(Sub() define.btnCreateGraph.PerformClick(), Ui.Reply(DialogResult.OK), Ui.CloseIt)
-    End Function
-
     <Fact>
     Public Sub EntryChecksStopCreateGraphWithTheirMessage()
-        WithDialog(
+        Ui.WithDialog(Function(main) main.frmCartesian_Define,
             Sub(define)
-                Dim seen = Create(define, Sub() define.txtMaxY.Text = "ten")
+                Dim seen = Ui.Create(define.btnCreateGraph, Sub() define.txtMaxY.Text = "ten")
                 Assert.StartsWith("There is a problem with the input information.", seen.Single().Message)
 
-                seen = Create(define, Sub() define.txtMaxY.Text = "2.5")
+                seen = Ui.Create(define.btnCreateGraph, Sub() define.txtMaxY.Text = "2.5")
                 Assert.Equal("The maximum value of ""y"" is not an integer.  Please enter an integer value to proceed.", seen.Single().Message)
 
-                seen = Create(define, Sub() define.txtMaxY.Text = "-10")
+                seen = Ui.Create(define.btnCreateGraph, Sub() define.txtMaxY.Text = "-10")
                 Assert.StartsWith("The minimum and maximum values of ""y"" are the same.", seen.Single().Message)
                 define.txtMaxY.Text = "10"
 
-                seen = Create(define, Sub() define.txtN_MinorX.Text = "0")
+                seen = Ui.Create(define.btnCreateGraph, Sub() define.txtN_MinorX.Text = "0")
                 Assert.StartsWith("The number of minor grid intervals on the x-axis is less than 1.", seen.Single().Message)
                 Assert.Equal("1", define.txtN_MinorX.Text)
 
-                seen = Create(define, Sub() define.txtN_MajorX.Text = "3")
+                seen = Ui.Create(define.btnCreateGraph, Sub() define.txtN_MajorX.Text = "3")
                 Assert.Contains("currently 20, must be a multiple of the number of x-axis major grid intervals, currently 3.", seen.Single().Message)
                 Assert.Equal("20", define.txtN_MajorX.Text)
             End Sub)
@@ -146,12 +129,13 @@ Public Class CartesianTests
 
     <Fact>
     Public Sub ReversedRangeIsSwappedAfterANotice()
-        WithDialog(
+        Ui.WithDialog(Function(main) main.frmCartesian_Define,
             Sub(define)
-                Dim seen = Create(define, Sub()
-                                              define.txtMinX.Text = "10"
-                                              define.txtMaxX.Text = "-10"
-                                          End Sub)
+                Dim seen = Ui.Create(define.btnCreateGraph,
+                    Sub()
+                        define.txtMinX.Text = "10"
+                        define.txtMaxX.Text = "-10"
+                    End Sub)
                 Assert.Equal({"Data Value Problem", "Cartesian Graph"}, seen.Select(Function(window) window.Caption))
                 Assert.Equal(-10.0, Cartesian_Show.xMin)
                 Assert.Equal(10.0, Cartesian_Show.xMax)
@@ -160,7 +144,7 @@ Public Class CartesianTests
 
     <Fact>
     Public Sub CopyXCopiesTheFourNumbersIntoY()
-        WithDialog(
+        Ui.WithDialog(Function(main) main.frmCartesian_Define,
             Sub(define)
                 define.txtMinX.Text = "1"
                 define.txtMaxX.Text = "7"
@@ -174,7 +158,7 @@ Public Class CartesianTests
 
     <Fact>
     Public Sub CloseOnTheGraphWindowAsksAndYesClosesItOnly()
-        WithDialog(
+        Ui.WithDialog(Function(main) main.frmCartesian_Define,
             Sub(define)
                 Dim keptByNo As Boolean
                 Dim seen = Ui.Answering(Sub() define.btnCreateGraph.PerformClick(),

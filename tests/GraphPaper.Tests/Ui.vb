@@ -51,6 +51,24 @@ Friend Module Ui
         Return seen
     End Function
 
+    ''' <summary>Runs a test on a define dialog that Form1 holds, shown as a user sees it.</summary>
+    Public Sub WithDialog(Of T As Form)(ByVal pick As Func(Of Form1, T), ByVal test As Action(Of T))
+        Using main As New Form1
+            Dim dialog As T = pick(main)
+            dialog.Show()
+            test(dialog)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Sets up a define dialog, clicks its Create Graph and answers each window with OK, a graph
+    ''' window by closing it. Returns the windows seen.
+    ''' </summary>
+    Public Function Create(ByVal createGraph As Button, ByVal setUp As Action) As List(Of Seen)
+        setUp()
+        Return Answering(Sub() createGraph.PerformClick(), Reply(DialogResult.OK), CloseIt)
+    End Function
+
     ''' <summary>Answers a message box with the given button.</summary>
     Public Function Reply(ByVal button As DialogResult) As Action(Of Form)
         Return Sub(window) window.DialogResult = button
