@@ -14,7 +14,8 @@ Namespace Printing
         ''' <summary>
         ''' Draws the form's client area into an image, which raises its Paint handlers, and prints
         ''' that image inside the margins of PrinterSettings.DefaultPageSettings, scaled down where it
-        ''' does not fit. PrintToPreview shows the page in a print preview dialog; any other action prints.
+        ''' does not fit. PrintToPreview shows the page in a print preview dialog; any other action
+        ''' prints it.
         ''' </summary>
         Public Sub Print()
             Using picture As New Bitmap(Form.ClientSize.Width, Form.ClientSize.Height)

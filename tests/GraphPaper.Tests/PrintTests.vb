@@ -9,7 +9,7 @@ Imports System.Threading
 Public Class PrintTests
     Implements IDisposable
 
-    Private ReadOnly pdfFolder As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+    Private ReadOnly pdfFolder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Form1.printDevice = Form1.DEFAULT_PRINT_DEVICE
