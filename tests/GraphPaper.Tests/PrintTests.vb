@@ -23,11 +23,10 @@ Public Class PrintTests
                 DirectCast(window, Cartesian_Show).btnPrint.PerformClick()
                 window.Close()
             End Sub
-        Using main As New Form1
-            Dim define As Cartesian_Define = main.frmCartesian_Define
-            define.Show()
-            Return Ui.Answering(Sub() define.btnCreateGraph.PerformClick(), {printAndClose}.Concat(answers).ToArray())
-        End Using
+        Dim seen As List(Of Ui.Seen) = Nothing
+        Ui.WithDialog(Function(main) main.frmCartesian_Define,
+            Sub(define) seen = Ui.Answering(Sub() define.btnCreateGraph.PerformClick(), {printAndClose}.Concat(answers).ToArray()))
+        Return seen
     End Function
 
     Private Function PdfFiles() As String()
