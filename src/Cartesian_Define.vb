@@ -425,7 +425,8 @@ Public Class Cartesian_Define
 
     Private Sub cboGraphSize_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboGraphSize.SelectedIndexChanged
         ' Reads the number-font combo, not the graph size, so changing the size refreshes
-        ' numberFontSize from whatever that combo currently holds.
-        numberFontSize = CInt(cboNumberFont.SelectedItem)
+        ' numberFontSize from whatever that combo currently holds. The " Select" placeholder is
+        ' left for Create Graph's fallback.
+        If cboNumberFont.SelectedIndex > 0 Then numberFontSize = CInt(cboNumberFont.SelectedItem)
     End Sub
 End Class

@@ -237,7 +237,7 @@ Public Class Cartesian_Show
 
         ' Rotate, show, restore
         initialState = e.Graphics.Save()
-        xform = New Matrix()
+        xform.Reset()
         ' The translation is appended after the rotation, so it moves the already rotated text in
         ' screen pixels. Swapping the two steps changes where the title lands.
         xform.Rotate(angle, MatrixOrder.Append)
@@ -329,7 +329,7 @@ Public Class Cartesian_Show
         End Using
         ' Set after the border so its outer half is not cut off. From here on, axes, ticks and
         ' numbers are clipped to the grid for the rest of this paint.
-        e.Graphics.Clip = New Region(borderRectangle)
+        e.Graphics.SetClip(borderRectangle)
 
 
         xConvertMinor = xSize * xMinor / xAxisDist
@@ -603,7 +603,8 @@ Public Class Cartesian_Show
         '***********
         '---- Done with drawing graph
         '-----------------------------------------------------------------------------------------------------------
-
+        numberFont.Dispose()
+        numberColor.Dispose()
     End Sub
 
     '-------------------------------------------------------------------------------------------------------------

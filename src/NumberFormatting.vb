@@ -152,7 +152,7 @@ Module NumberFormatting
             Case 4 : FormatRoundedFixed = Format(Round(x, 4), "#,##0.0000")
             Case 5 : FormatRoundedFixed = Format(Round(x, 5), "#,##0.00000")
             Case 6 : FormatRoundedFixed = Format(Round(x, 6), "#,##0.000000")
-            Case Else : FormatRoundedFixed = Format(Round(x, 4), "#,##0.000000")
+            Case Else : FormatRoundedFixed = Format(Round(x, 4), "#,##0.0000")
         End Select
     End Function
 #End Region

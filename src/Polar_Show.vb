@@ -374,6 +374,9 @@ Partial Public Class Polar_Show
             txtTest.Text &= vbCrLf & "qAxisShow" & vbTab & "qTotalIntervals" & vbCrLf
             txtTest.Text &= qAxisShow & vbTab & vbTab & qTotalIntervals & vbCrLf
         End If
+        myFont.Dispose()
+        myNumberColor.Dispose()
+        myAngularColor.Dispose()
     End Sub
 
 

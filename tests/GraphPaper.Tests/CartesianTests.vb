@@ -143,6 +143,22 @@ Public Class CartesianTests
     End Sub
 
     <Fact>
+    Public Sub NumberFontLeftOnSelectFallsBackWhetherTheSizeIsChosenOrNot()
+        For Each size In {-1, 5}
+            Ui.WithDialog(Function(main) main.frmCartesian_Define,
+                Sub(define)
+                    Dim seen = Ui.Create(define.btnCreateGraph,
+                        Sub()
+                            define.cboNumberFont.SelectedIndex = 0
+                            define.cboGraphSize.SelectedIndex = size
+                        End Sub)
+                    Assert.Equal("Cartesian Graph", seen.Single().Caption)
+                    Assert.Equal(6S, Cartesian_Define.numberFontSize)
+                End Sub)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub CopyXCopiesTheFourNumbersIntoY()
         Ui.WithDialog(Function(main) main.frmCartesian_Define,
             Sub(define)
