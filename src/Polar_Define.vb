@@ -289,19 +289,19 @@ Partial Public Class Polar_Define
         txtGraphTitle.Text = ""
     End Sub
 
-    Private Sub txtMinX_DoubleClick(sender As Object, e As System.EventArgs) Handles txtMinR.DoubleClick
+    Private Sub txtMinR_DoubleClick(sender As Object, e As System.EventArgs) Handles txtMinR.DoubleClick
         txtMinR.Text = ""
     End Sub
 
-    Private Sub txtMaxX_DoubleClick(sender As Object, e As System.EventArgs) Handles txtMaxR.DoubleClick
+    Private Sub txtMaxR_DoubleClick(sender As Object, e As System.EventArgs) Handles txtMaxR.DoubleClick
         txtMaxR.Text = ""
     End Sub
 
-    Private Sub txtN_MajorX_DoubleClick(sender As Object, e As System.EventArgs) Handles txtN_MajorR.DoubleClick
+    Private Sub txtN_MajorR_DoubleClick(sender As Object, e As System.EventArgs) Handles txtN_MajorR.DoubleClick
         txtN_MajorR.Text = ""
     End Sub
 
-    Private Sub txtN_MinorX_DoubleClick(sender As Object, e As System.EventArgs) Handles txtN_MinorR.DoubleClick
+    Private Sub txtN_MinorR_DoubleClick(sender As Object, e As System.EventArgs) Handles txtN_MinorR.DoubleClick
         txtN_MinorR.Text = ""
     End Sub
 
