@@ -24,12 +24,12 @@ Public Class Cartesian_Define
     ''' Starting values until Print Options is used; after that they are overwritten from Form1 each
     ''' time that dialog closes.
     ''' </summary>
-    Public Shared printDevice As Short = 1
-    Public Shared printOrientation As Short = 1
-    Public Shared marginLeft As Single = 0.2
-    Public Shared marginRight As Single = 0.2
-    Public Shared marginTop As Single = 0.3
-    Public Shared marginBottom As Single = 0.2
+    Public Shared printDevice As Short = Form1.DEFAULT_PRINT_DEVICE
+    Public Shared printOrientation As Short = Form1.DEFAULT_PRINT_ORIENTATION
+    Public Shared marginLeft As Single = Form1.DEFAULT_MARGIN_LEFT
+    Public Shared marginRight As Single = Form1.DEFAULT_MARGIN_RIGHT
+    Public Shared marginTop As Single = Form1.DEFAULT_MARGIN_TOP
+    Public Shared marginBottom As Single = Form1.DEFAULT_MARGIN_BOTTOM
 
     Private Sub Cartesian_Define_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim iCtr As Short = 1
@@ -45,7 +45,7 @@ Public Class Cartesian_Define
         ' 1 means nothing was chosen. Items are later converted straight to numbers, so new
         ' entries must be a number with only padding spaces.
         cboGraphSize.Items.Add(" Select")
-        For iCtr = 1 To 8
+        For iCtr = 1 To Cartesian_Show.MAXINCHES
             cboGraphSize.Items.Add("     " & iCtr.ToString)
         Next
 

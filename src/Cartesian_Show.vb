@@ -548,9 +548,9 @@ Public Class Cartesian_Show
 
                     If yGridPxLoc <> pxBottom Then              ' No numbers on '0' line , Y = 0
 
-                        ' A fixed position 5 px inside the left edge, since XINDENT is 60. These
-                        ' labels get no padding, so they line up on the left.
-                        pt.X = CSng(65)
+                        ' A fixed position 5 px inside the left edge. These labels get no
+                        ' padding, so they line up on the left.
+                        pt.X = XINDENT + 5
                         pt.Y = CSng(yGridPxLoc - 7 + (8 - numberFontSize))
                         e.Graphics.DrawString(numberText, numberFont, numberColor, pt)
                     End If

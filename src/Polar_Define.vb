@@ -26,12 +26,12 @@ Partial Public Class Polar_Define
 
     Public Shared iShowDetail As Short = 0   'show error check values toggle
     Public Shared iShowNumbers As Short = 0  'show r-axis numbers toggle
-    Public Shared printDevice As Short = 1  'default print device
-    Public Shared printOrientation As Short = 1 'default orientation
-    Public Shared marginLeft As Single = 0.2   'default in inches
-    Public Shared marginRight As Single = 0.2 'default in inches
-    Public Shared marginTop As Single = 0.3   'default in inches
-    Public Shared marginBottom As Single = 0.2 'default in inches
+    Public Shared printDevice As Short = Form1.DEFAULT_PRINT_DEVICE
+    Public Shared printOrientation As Short = Form1.DEFAULT_PRINT_ORIENTATION
+    Public Shared marginLeft As Single = Form1.DEFAULT_MARGIN_LEFT   'in inches
+    Public Shared marginRight As Single = Form1.DEFAULT_MARGIN_RIGHT 'in inches
+    Public Shared marginTop As Single = Form1.DEFAULT_MARGIN_TOP   'in inches
+    Public Shared marginBottom As Single = Form1.DEFAULT_MARGIN_BOTTOM 'in inches
     ''' <summary>
     ''' One display window per define window, reused on every Create Graph click.
     ''' </summary>
@@ -59,7 +59,7 @@ Partial Public Class Polar_Define
         cboGraphSize.Items.Add(" Select")
         ' The placeholder sits at index 0, so each item index equals its inch value, up to
         ' MAXINCHES.
-        For intIndex = 1 To 7
+        For intIndex = 1 To MAXINCHES
             cboGraphSize.Items.Add("     " & intIndex.ToString)
         Next
         cboTitleFont.Items.Clear()

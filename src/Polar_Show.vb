@@ -70,7 +70,7 @@ Partial Public Class Polar_Show
 
         xMin = Polar_Define.rMin
         xMax = Polar_Define.rMax
-        maxInches = 7
+        maxInches = Polar_Define.MAXINCHES
         inchSize = Polar_Define.inchSize
         titleFontSize = Polar_Define.titleFontSize
         axisFontSize = Polar_Define.axisFontSize
@@ -120,7 +120,7 @@ Partial Public Class Polar_Show
             txtTest.Text = "ERROR CHECK PARAMETERS" & vbCrLf & vbCrLf
         End If
 
-        lblGraphTitle.Location = New Point(90, lblGraphTitle.Location.Y)
+        lblGraphTitle.Location = New Point(XINDENT, lblGraphTitle.Location.Y)
         ' Same width as graphPixels, so the title centres over the plot.
         lblGraphTitle.Width = MAX_PIXELS * inchSize / maxInches
         myFont = New Font("Calibri", titleFontSize, FontStyle.Bold)
