@@ -166,8 +166,7 @@ Public Class Cartesian_Define
             axisFontSize = CShort(cboAxisFont.SelectedItem)
             ' Falls back to index 1, 6 point, not the 8 point selected at load.
             If cboNumberFont.SelectedIndex < 1 Then cboNumberFont.SelectedIndex = 1
-            ' The CInt result is stored in a Short; the list only holds 6 to 10.
-            numberFontSize = CInt(cboNumberFont.SelectedItem)
+            numberFontSize = CShort(cboNumberFont.SelectedItem)
             If cboBorderWidth.SelectedIndex < 1 Then cboBorderWidth.SelectedIndex = 2
             borderWidth = CShort(cboBorderWidth.SelectedItem)
             If cboAxisWidth.SelectedIndex < 1 Then cboAxisWidth.SelectedIndex = 2
@@ -427,6 +426,6 @@ Public Class Cartesian_Define
         ' Reads the number-font combo, not the graph size, so changing the size refreshes
         ' numberFontSize from whatever that combo currently holds. The " Select" placeholder is
         ' left for Create Graph's fallback.
-        If cboNumberFont.SelectedIndex > 0 Then numberFontSize = CInt(cboNumberFont.SelectedItem)
+        If cboNumberFont.SelectedIndex > 0 Then numberFontSize = CShort(cboNumberFont.SelectedItem)
     End Sub
 End Class

@@ -129,8 +129,6 @@ Public Class Cartesian_Show
             txtTest.Text = "ERROR CHECK PARAMETERS" & vbCrLf & vbCrLf
         End If
 
-        Dim lblDisplay As Label = lblGraphTitle
-        Dim xPtr As Integer = XINDENT
         Dim graphFont As Font                       ' Font used for x-axis text and y-axis title
         Const RFactor As Single = 7.0F              ' Width of charater rotated by 90 degrees  ( RFactor * Font size * string length = "height" of string
         Dim pxLeft As Long                          ' Pixel value of left edge of graph
@@ -178,7 +176,7 @@ Public Class Cartesian_Show
 
         '   Resize label controls to be AT MOST the width of the graph points
         '   Resize label controls for new screen location
-        lblDisplay.Location = New Point(xPtr, lblDisplay.Location.Y)
+        lblGraphTitle.Location = New Point(XINDENT, lblGraphTitle.Location.Y)
         ' Same width as the grid, with the left edge at XINDENT, so the centred title sits over
         ' the grid.
         lblGraphTitle.Width = CInt(XSIZEMAX * inchSize / MAXINCHES)
@@ -611,18 +609,14 @@ Public Class Cartesian_Show
     ' Convert X and Y coordinates based on location on Cartesian plane
     '-------------------------------------------------------------------------------------------------------------
     Function ConvertX(ByVal xInput As Double)
-        Dim xConvert As Object
         ' Maps a data x to a pixel column: xLeft gives 60 and xLeft + xAxisDist gives 60 + xSize.
         ' It uses xLeft and xAxisDist as set in Draw, so it is only meaningful after a paint.
-        xConvert = XINDENT + xSize * ((xInput - xLeft) / xAxisDist)
-        Return xConvert
+        Return XINDENT + xSize * ((xInput - xLeft) / xAxisDist)
     End Function
     Function ConvertY(ByVal yInput As Double)
-        Dim yConvert As Object
         ' Works in the opposite direction for y: yBottom maps to the bottom edge at 50 + ySize,
         ' and yBottom + yAxisDist maps to the top edge at 50.
-        yConvert = YINDENT + ySize - ySize * ((yInput - yBottom) / yAxisDist)
-        Return yConvert
+        Return YINDENT + ySize - ySize * ((yInput - yBottom) / yAxisDist)
     End Function
 
 

@@ -80,7 +80,7 @@ Module NumberFormatting
     Public Sub Print(ByVal printForm As Form)
         Dim myPrint As Microsoft.VisualBasic.PowerPacks.Printing.PrintForm
         myPrint = New Microsoft.VisualBasic.PowerPacks.Printing.PrintForm
-        myPrint.Form = CType(printForm, Form)
+        myPrint.Form = printForm
 
         ''[ printDevice ]
         Select Case Form1.printDevice
